@@ -33,12 +33,12 @@ Public Module convertDatesTimes
         lSeconds = Math.Abs(pHA) * 4 * 60
 
         If pHA >= 0 Then lSign = "" Else lSign = "-"
-        lTime = TimeSpan.FromSeconds(lSeconds)
+        'Round to whole seconds first, so 59.5 seconds and more carry into the minutes
+        lTime = TimeSpan.FromSeconds(Math.Round(lSeconds, MidpointRounding.AwayFromZero))
 
-        'Time is positive so fractions of seconds can be converted simply
         ConvertHourAngleToHMS = lSign & lTime.Hours.ToString("0#", CultureInfo.InvariantCulture) & ":" &
                                     lTime.Minutes.ToString("0#", CultureInfo.InvariantCulture) & ":" &
-                                    (lTime.Seconds + lTime.Milliseconds / 1000).ToString("0#", CultureInfo.InvariantCulture)
+                                    lTime.Seconds.ToString("0#", CultureInfo.InvariantCulture)
 
     End Function
 

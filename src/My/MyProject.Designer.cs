@@ -138,6 +138,12 @@ namespace SeltaLix.My {
                     return Instance;
                 }
             }
+            
+            [global::System.Diagnostics.DebuggerHidden()]
+            private void Dispose__Instance__<T>(ref T instance) where T : global::System.Windows.Forms.Form {
+                instance.Dispose();
+                instance = null;
+            }
         }
     }
 }

@@ -73,6 +73,24 @@ namespace SeltaLix.My_Project {
                 this["LastTimerTimeEntered"] = value;
             }
         }
+        
+        [global::System.Configuration.ApplicationScopedSettingAttribute()]
+        [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
+        [global::System.Configuration.DefaultSettingValueAttribute("time.nist.gov")]
+        public string NISTServer {
+            get {
+                return ((string)(this["NISTServer"]));
+            }
+        }
+        
+        [global::System.Configuration.ApplicationScopedSettingAttribute()]
+        [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
+        [global::System.Configuration.DefaultSettingValueAttribute("13")]
+        public int NISTPort {
+            get {
+                return ((int)(this["NISTPort"]));
+            }
+        }
     }
 }
 

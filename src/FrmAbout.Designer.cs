@@ -1,0 +1,87 @@
+using System.Windows.Forms;
+
+namespace SeltaLix;
+
+partial class FrmAbout
+{
+    /// <summary>
+    /// Required designer variable.
+    /// </summary>
+    private System.ComponentModel.IContainer components = null;
+
+    /// <summary>
+    /// Clean up any resources being used.
+    /// </summary>
+    /// <param name="disposing">true if managed resources should be disposed; otherwise, false.</param>
+    protected override void Dispose(bool disposing)
+    {
+        if (disposing && (components != null))
+        {
+            components.Dispose();
+        }
+        base.Dispose(disposing);
+    }
+
+    #region Windows Form Designer generated code
+
+    /// <summary>
+    /// Required method for Designer support - do not modify
+    /// the contents of this method with the code editor.
+    /// </summary>
+    private void InitializeComponent()
+    {
+        this.lblTitle = new System.Windows.Forms.Label();
+        this.lblVersion = new System.Windows.Forms.Label();
+        this.btnOK = new System.Windows.Forms.Button();
+        this.SuspendLayout();
+        // 
+        // lblTitle
+        // 
+        this.lblTitle.AutoSize = true;
+        this.lblTitle.Font = new System.Drawing.Font("Segoe UI", 12F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point);
+        this.lblTitle.Location = new System.Drawing.Point(12, 12);
+        this.lblTitle.Name = "lblTitle";
+        // 
+        // lblVersion
+        // 
+        this.lblVersion.AutoSize = true;
+        this.lblVersion.Location = new System.Drawing.Point(12, 44);
+        this.lblVersion.Name = "lblVersion";
+        // 
+        // btnOK
+        // 
+        this.btnOK.DialogResult = System.Windows.Forms.DialogResult.OK;
+        this.btnOK.Location = new System.Drawing.Point(137, 72);
+        this.btnOK.Name = "btnOK";
+        this.btnOK.Size = new System.Drawing.Size(75, 23);
+        this.btnOK.TabIndex = 0;
+        this.btnOK.Text = "OK";
+        this.btnOK.UseVisualStyleBackColor = true;
+        // 
+        // FrmAbout
+        // 
+        this.AcceptButton = this.btnOK;
+        this.AutoScaleDimensions = new System.Drawing.SizeF(6F, 13F);
+        this.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font;
+        this.CancelButton = this.btnOK;
+        this.ClientSize = new System.Drawing.Size(224, 107);
+        this.Controls.Add(this.lblTitle);
+        this.Controls.Add(this.lblVersion);
+        this.Controls.Add(this.btnOK);
+        this.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog;
+        this.MaximizeBox = false;
+        this.MinimizeBox = false;
+        this.Name = "FrmAbout";
+        this.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent;
+        this.Text = "About";
+        this.Load += new System.EventHandler(this.FrmAbout_Load);
+        this.ResumeLayout(false);
+        this.PerformLayout();
+    }
+
+    #endregion
+
+    private Label lblTitle;
+    private Label lblVersion;
+    private Button btnOK;
+}
