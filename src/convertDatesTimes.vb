@@ -60,16 +60,16 @@ Public Module convertDatesTimes
             lTime = Trim(pTime)
 
             'Detect if negative time passed (could be local siderial time, but doesn't commonly want to be negative)
-            If Left(pTime, 1) = "-" Then
-                lTime = Right$(lTime, pTime.Length - 1)
+            If Left(lTime, 1) = "-" Then
+                lTime = Right$(lTime, lTime.Length - 1)
                 lNegative = True
             End If
 
-            'Pad to HH:mm:ss if necessary
-            If lTime.Length = 5 Then lTime = lTime & ":00"
-
             'Pad to 2nd char if necessary
             If lTime.Substring(1, 1) = ":" Then lTime = "0" & lTime
+
+            'Pad to HH:mm:ss if necessary
+            If lTime.Length = 5 Then lTime = lTime & ":00"
 
             lTimeDate = DateTime.ParseExact(lTime, "HH:mm:ss", CultureInfo.InvariantCulture)
 

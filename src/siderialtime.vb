@@ -66,14 +66,13 @@ Public Module siderialtime
         vJD = vJulian + TimeToFractionOfDay(UTHHMMSS)
 
         dE = NutationInLongitude(vJD)
-        ' These results are not brought back into 0 to 360 after nutation is added.
-        pApparentGMST = pApparentGMST + dE * Math.Cos(vObliquity * gTypes.gDegsToRads)
-        pApparentLMST = pApparentLMST + dE * Math.Cos(vObliquity * gTypes.gDegsToRads)
+        pApparentGMST = Range0to360(pApparentGMST + dE * Math.Cos(vObliquity * gTypes.gDegsToRads))
+        pApparentLMST = Range0to360(pApparentLMST + dE * Math.Cos(vObliquity * gTypes.gDegsToRads))
 
     End Sub
 
     ''' <summary>
-    ''' Only values above 360 are reduced. 360 itself and negative values come back unchanged.
+    ''' Values above 360 are reduced and negative values raised. 360 itself comes back unchanged.
     ''' </summary>
     Private Function Range0to360(pVal As Double) As Double
 
@@ -81,6 +80,10 @@ Public Module siderialtime
 
         Do While Range0to360 > 360
             Range0to360 = Range0to360 - 360
+        Loop
+
+        Do While Range0to360 < 0
+            Range0to360 = Range0to360 + 360
         Loop
 
     End Function

@@ -128,10 +128,12 @@ namespace SeltaLix.PL
                 if (rbCountDown.Checked)
                 {
                     txtTimer.Text = My_Project.Settings.Default.LastTimerTimeEntered.Hours.ToString("00") + ":" + My_Project.Settings.Default.LastTimerTimeEntered.Minutes.ToString("00") + ":" + My_Project.Settings.Default.LastTimerTimeEntered.Seconds.ToString("00");
+                    TimerTime = TimeOnly.FromTimeSpan(My_Project.Settings.Default.LastTimerTimeEntered);
                 }
                 else
                 {
                     txtTimer.Text = "00:00:00";
+                    TimerTime = TimeOnly.MinValue;
                 }
 
             }

@@ -31,6 +31,10 @@ Public Class AstronomyTests
         ' 9845.354167 days later GMST has turned 360.98564736629 degrees a day.
         CalcSiderialTime(#12/15/2026#, "20:30:00", 0, lGMST, lLMST, lApparentGMST, lApparentLMST)
         Assert.Equal(32.008023, lGMST, 5)
+
+        ' A day before J2000.0 the sum is negative and is brought back into 0 to 360.
+        CalcSiderialTime(#12/31/1999#, "12:00", 0, lGMST, lLMST, lApparentGMST, lApparentLMST)
+        Assert.Equal(279.474971, lGMST, 5)
     End Sub
 
     <Fact>
@@ -60,6 +64,7 @@ Public Class AstronomyTests
     Public Sub TimeToFractionOfDayPadsAndKeepsTheSign()
         Assert.Equal(0.25, TimeToFractionOfDay("06:00"))
         Assert.Equal(0.25, TimeToFractionOfDay("6:00:00"))
+        Assert.Equal(0.25, TimeToFractionOfDay("6:00"))
         Assert.Equal(-0.75, TimeToFractionOfDay("-18:00:00"))
     End Sub
 

@@ -35,6 +35,13 @@ namespace SeltaLix.Tests
                 UI.Find<RadioButton>(lTimer, "rbCountDown").Checked = true;
                 UI.Find<Button>(lTimer, "btnReset").PerformClick();
                 Assert.Equal("00:00:05", lText.Text);
+
+                // Reset while running: the count goes on from the reset value.
+                lStart.PerformClick();
+                Assert.True(UI.PumpUntil(() => lText.Text == "00:00:04"));
+                UI.Find<Button>(lTimer, "btnReset").PerformClick();
+                Assert.True(UI.PumpUntil(() => lText.Text != "00:00:05"));
+                Assert.Equal("00:00:04", lText.Text);
             }
         }
 
