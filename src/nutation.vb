@@ -20,7 +20,7 @@ Public Module nutation
         'however the serch on net comments its a very long formula 
         'so if any one can optize it please feel welt at liberty :))
 
-        Dim JD, T, T2, T3, el, elp, f, d, n As Double
+        Dim JD, T, T2, T3, D, l, ll, F, O As Double
         JD = pJulianDate
         ' T is in Julian centuries from JD 2451545.0, so T = 1 at JD 2488070.0.
         T = (JD - 2451545#) / 36525
@@ -28,62 +28,59 @@ Public Module nutation
         T3 = T * T * T 'T Cubed.
 
         'all angles are in degrees compute them here
-        el = 297.85036 + 445267.11148 * T - 0.0019142 * T2 + (T3 / 189474.0)
-        ' The names here differ from NutationInLongitude. el holds the Moon's mean elongation, elp
-        ' the Sun's mean anomaly, f the Moon's mean anomaly, d the argument of latitude and n the
-        ' node. Every cosine term below is written for this assignment, so swapping one name means
-        ' rewriting the terms.
-        el = el * gDegsToRads
-        elp = 357.52772 + 35999.05034 * T - 0.0001603 * T2 - (T3 / 300000.0)
-        elp = elp * gDegsToRads
-        f = 134.96298 + 477198.867398 * T + 0.0086972 * T2 + (T3 / 56250.0)
-        f = f * gDegsToRads
-        d = 93.27191 + 483202.017538 * T - 0.0036825 * T2 + (T3 / 327270.0)
-        d = d * gDegsToRads
-        n = 125.04452 - 1934.136261 * T + 0.0020708 * T2 + (T3 / 450000.0)
+        D = 297.85036 + 445267.11148 * T - 0.0019142 * T2 + (T3 / 189474.0)
+        ' D, l, ll, F and O are the same angles as in NutationInLongitude.
+        D = D * gDegsToRads
+        l = 357.52772 + 35999.05034 * T - 0.0001603 * T2 - (T3 / 300000.0)
+        l = l * gDegsToRads
+        ll = 134.96298 + 477198.867398 * T + 0.0086972 * T2 + (T3 / 56250.0)
+        ll = ll * gDegsToRads
+        F = 93.27191 + 483202.017538 * T - 0.0036825 * T2 + (T3 / 327270.0)
+        F = F * gDegsToRads
+        O = 125.04452 - 1934.136261 * T + 0.0020708 * T2 + (T3 / 450000.0)
         ' The angles are not reduced to 0 to 360 before the trig calls. Math.Cos and Math.Sin
         ' accept any size, so the sum does not depend on that.
-        n = n * gDegsToRads
+        O = O * gDegsToRads
 
         'This summation right from the table 32.3
-        CalcNutation = (Math.Cos(n) * (92025 + 8.9 * T)) +
-              Math.Cos(2 * (d - el + n)) * (5736 - 3.1 * T) +
-              Math.Cos(2 * (d + n)) * (977 - 0.5 * T) +
-              Math.Cos(2 * n) * (0.5 * T - 895) +
-              Math.Cos(elp) * (54 - 0.1 * T) -
-              7 * Math.Cos(f) +
-              Math.Cos(elp + 2 * (d - el + n)) * (224 - 0.6 * T) +
-              200 * Math.Cos(2 * d + n) +
-              Math.Cos(f + 2 * (d + n)) * (129 - 0.1 * T) +
-              Math.Cos(2 * (d - el + n) - elp) * (0.3 * T - 95) -
-              70 * Math.Cos(2 * (d - el) + n) -
-              53 * Math.Cos(2 * (d + n) - f) -
-              33 * Math.Cos(f + n) +
-              26 * Math.Cos(2 * (el + d + n) - f) +
-              32 * Math.Cos(n - f) +
-              27 * Math.Cos(f + 2 * d + n) -
-              24 * Math.Cos(2 * (d - f) + n) +
-              16 * Math.Cos(2 * (el + d + n)) +
-              13 * Math.Cos(2 * (f + d + n)) -
-              12 * Math.Cos(f + 2 * (d - el + n)) -
-              10 * Math.Cos(2 * d + n - f) -
-              8 * Math.Cos(2 * el - f + n) +
-              7 * Math.Cos(2 * (elp - el + d + n)) +
-              9 * Math.Cos(elp + n) +
-              7 * Math.Cos(f + n - 2 * el) +
-              6 * Math.Cos(n - elp) +
-              5 * Math.Cos(2 * (el + d) - f + n) +
-              3 * Math.Cos(f + 2 * (d + el + n)) -
-              3 * Math.Cos(elp + 2 * (d + n)) +
-              3 * Math.Cos(2 * (d + n) - elp) +
-              3 * Math.Cos(2 * (el + d) + n) -
-              3 * Math.Cos(2 * (f + d + n - el)) -
-              3 * Math.Cos(f + 2 * (d - el) + n) +
-              3 * Math.Cos(2 * (el - f) + n) +
-              3 * Math.Cos(2 * el + n) +
-              3 * Math.Cos(2 * (d - el) + n - elp) +
-              3 * Math.Cos(n - 2 * el) +
-              3 * Math.Cos(2 * (f + d) + n)
+        CalcNutation = (Math.Cos(O) * (92025 + 8.9 * T)) +
+              Math.Cos(2 * (F - D + O)) * (5736 - 3.1 * T) +
+              Math.Cos(2 * (F + O)) * (977 - 0.5 * T) +
+              Math.Cos(2 * O) * (0.5 * T - 895) +
+              Math.Cos(l) * (54 - 0.1 * T) -
+              7 * Math.Cos(ll) +
+              Math.Cos(l + 2 * (F - D + O)) * (224 - 0.6 * T) +
+              200 * Math.Cos(2 * F + O) +
+              Math.Cos(ll + 2 * (F + O)) * (129 - 0.1 * T) +
+              Math.Cos(2 * (F - D + O) - l) * (0.3 * T - 95) -
+              70 * Math.Cos(2 * (F - D) + O) -
+              53 * Math.Cos(2 * (F + O) - ll) -
+              33 * Math.Cos(ll + O) +
+              26 * Math.Cos(2 * (D + F + O) - ll) +
+              32 * Math.Cos(O - ll) +
+              27 * Math.Cos(ll + 2 * F + O) -
+              24 * Math.Cos(2 * (F - ll) + O) +
+              16 * Math.Cos(2 * (D + F + O)) +
+              13 * Math.Cos(2 * (ll + F + O)) -
+              12 * Math.Cos(ll + 2 * (F - D + O)) -
+              10 * Math.Cos(2 * F + O - ll) -
+              8 * Math.Cos(2 * D - ll + O) +
+              7 * Math.Cos(2 * (l - D + F + O)) +
+              9 * Math.Cos(l + O) +
+              7 * Math.Cos(ll + O - 2 * D) +
+              6 * Math.Cos(O - l) +
+              5 * Math.Cos(2 * (D + F) - ll + O) +
+              3 * Math.Cos(ll + 2 * (F + D + O)) -
+              3 * Math.Cos(l + 2 * (F + O)) +
+              3 * Math.Cos(2 * (F + O) - l) +
+              3 * Math.Cos(2 * (D + F) + O) -
+              3 * Math.Cos(2 * (ll + F + O - D)) -
+              3 * Math.Cos(ll + 2 * (F - D) + O) +
+              3 * Math.Cos(2 * (D - ll) + O) +
+              3 * Math.Cos(2 * D + O) +
+              3 * Math.Cos(2 * (F - D) + O - l) +
+              3 * Math.Cos(O - 2 * D) +
+              3 * Math.Cos(2 * (ll + F) + O)
         'convert to degrees
         CalcNutation = CalcNutation / 36000000#
 
