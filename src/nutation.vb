@@ -20,10 +20,9 @@ Public Module nutation
         'however the serch on net comments its a very long formula 
         'so if any one can optize it please feel welt at liberty :))
 
-        Dim JD, T, T2, T3, D, l, ll, F, O As Double
-        JD = pJulianDate
+        Dim T, T2, T3, D, l, ll, F, O As Double
         ' T is in Julian centuries from JD 2451545.0, so T = 1 at JD 2488070.0.
-        T = (JD - 2451545#) / 36525
+        T = (pJulianDate - 2451545#) / 36525
         T2 = T * T 'T Squared.
         T3 = T * T * T 'T Cubed.
 
