@@ -75,7 +75,7 @@ Public Module convertDatesTimes
 
             lSeconds = lTimeDate.Hour * 3600 + lTimeDate.Minute * 60 + lTimeDate.Second
             ' For example, "06:00" is padded to "06:00:00", which gives 21600 / 86400 = 0.25.
-            TimeToFractionOfDay = lSeconds / 86400
+            TimeToFractionOfDay = lSeconds / gSecsInDay
 
             If lNegative Then TimeToFractionOfDay = -TimeToFractionOfDay
 
@@ -144,7 +144,7 @@ Public Module convertDatesTimes
         vD = Int(30.6001 * (vM + 1))
         CalcJulian = vB + vC + vD + vDay - 0.5
 
-        CalcJulian = CalcJulian + 2415020
+        CalcJulian = CalcJulian + gJulianLong
         '2415020 is julian date at Jan 1 1900
 
     End Function
