@@ -24,7 +24,6 @@ Public Module siderialtime
         Dim vJD As Double
         Dim vD As Double
         Dim vDm As Double
-        Dim n As Double
         Dim vJulian As Double
         Dim vObliquity As Double
         Dim dE As Double
@@ -50,8 +49,6 @@ Public Module siderialtime
         ' pLong is added in degrees, so a west longitude must be passed as negative.
         pLMST = 280.46061837 + (360.98564736629 * vD) + pLong
         pLMST = Range0to360(pLMST)
-
-        n = vD / 36525
 
         pApparentGMST = 280.46061837 + (360.98564736629 * vD)
         pApparentGMST = Range0to360(pApparentGMST)
