@@ -93,7 +93,7 @@ namespace SeltaLix
                     lClient.ReceiveTimeout = 10000;
                     using (var lReader = new StreamReader(lClient.GetStream()))
                     {
-                        My.MyProject.Forms.frmNISTRawDataReturn.txtNISTReposnseRaw.Text = lReader.ReadToEnd().Trim();
+                        My.MyProject.Forms.frmNISTRawDataReturn.txtNISTResponseRaw.Text = lReader.ReadToEnd().Trim();
                     }
                 }
                 My.MyProject.Forms.frmNISTRawDataReturn.Show();

@@ -30,8 +30,8 @@ namespace SeltaLix
         [System.Diagnostics.DebuggerStepThrough()]
         private void InitializeComponent()
         {
-            this.txtNISTReposnseRaw = new System.Windows.Forms.TextBox();
-            this.txtNISTReposnseRaw.TextChanged += new System.EventHandler(TxtNISTReposnseRaw_TextChanged);
+            this.txtNISTResponseRaw = new System.Windows.Forms.TextBox();
+            this.txtNISTResponseRaw.TextChanged += new System.EventHandler(TxtNISTResponseRaw_TextChanged);
             this.GroupBox1 = new System.Windows.Forms.GroupBox();
             this.Label8 = new System.Windows.Forms.Label();
             this.txtFormattedNISTUTCConfirmation = new System.Windows.Forms.TextBox();
@@ -50,14 +50,14 @@ namespace SeltaLix
             this.GroupBox1.SuspendLayout();
             this.SuspendLayout();
             // 
-            // txtNISTReposnseRaw
+            // txtNISTResponseRaw
             // 
-            this.txtNISTReposnseRaw.Location = new System.Drawing.Point(11, 23);
-            this.txtNISTReposnseRaw.Margin = new System.Windows.Forms.Padding(5);
-            this.txtNISTReposnseRaw.Name = "txtNISTReposnseRaw";
-            this.txtNISTReposnseRaw.ReadOnly = true;
-            this.txtNISTReposnseRaw.Size = new System.Drawing.Size(483, 22);
-            this.txtNISTReposnseRaw.TabIndex = 0;
+            this.txtNISTResponseRaw.Location = new System.Drawing.Point(11, 23);
+            this.txtNISTResponseRaw.Margin = new System.Windows.Forms.Padding(5);
+            this.txtNISTResponseRaw.Name = "txtNISTResponseRaw";
+            this.txtNISTResponseRaw.ReadOnly = true;
+            this.txtNISTResponseRaw.Size = new System.Drawing.Size(483, 22);
+            this.txtNISTResponseRaw.TabIndex = 0;
             // 
             // GroupBox1
             // 
@@ -75,7 +75,7 @@ namespace SeltaLix
             this.GroupBox1.Controls.Add(this.txtFormattedNISTJD);
             this.GroupBox1.Controls.Add(this.Label2);
             this.GroupBox1.Controls.Add(this.txtFormattedNISTDateTime);
-            this.GroupBox1.Controls.Add(this.txtNISTReposnseRaw);
+            this.GroupBox1.Controls.Add(this.txtNISTResponseRaw);
             this.GroupBox1.Location = new System.Drawing.Point(12, 3);
             this.GroupBox1.Name = "GroupBox1";
             this.GroupBox1.Size = new System.Drawing.Size(507, 257);
@@ -221,7 +221,7 @@ namespace SeltaLix
             this.ResumeLayout(false);
         }
 
-        internal System.Windows.Forms.TextBox txtNISTReposnseRaw;
+        internal System.Windows.Forms.TextBox txtNISTResponseRaw;
         internal System.Windows.Forms.GroupBox GroupBox1;
         internal System.Windows.Forms.Label Label8;
         internal System.Windows.Forms.TextBox txtFormattedNISTUTCConfirmation;

@@ -16,11 +16,11 @@ namespace SeltaLix
         /// Fills the formatted boxes from the raw line of the NIST daytime service:
         /// JJJJJ YR-MO-DA HH:MM:SS TT L H msADV UTC(NIST) OTM.
         /// </summary>
-        private void TxtNISTReposnseRaw_TextChanged(object sender, EventArgs e)
+        private void TxtNISTResponseRaw_TextChanged(object sender, EventArgs e)
         {
             try
             {
-                string[] lFields = txtNISTReposnseRaw.Text.Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries);
+                string[] lFields = txtNISTResponseRaw.Text.Split(new[] { ' ' }, StringSplitOptions.RemoveEmptyEntries);
                 int lTT = int.Parse(lFields[3]);
 
                 txtFormattedNISTJD.Text = lFields[0];

@@ -44,7 +44,7 @@ namespace SeltaLix.Tests
                 frmNISTRawDataReturn lNIST = My.MyProject.Forms.frmNISTRawDataReturn;
 
                 Assert.True(lNIST.Visible);
-                Assert.Matches(@"^\d{5} \d\d-\d\d-\d\d \d\d:\d\d:\d\d (00|50) 0 0 0\.0 UTC\(NIST\) \*$", lNIST.txtNISTReposnseRaw.Text);
+                Assert.Matches(@"^\d{5} \d\d-\d\d-\d\d \d\d:\d\d:\d\d (00|50) 0 0 0\.0 UTC\(NIST\) \*$", lNIST.txtNISTResponseRaw.Text);
                 DateTime lShown = DateTime.ParseExact(lNIST.txtFormattedNISTDateTime.Text, "yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture);
                 Assert.InRange((DateTime.UtcNow - lShown).TotalSeconds, 0, 5);
                 Assert.Equal((lShown.Date - new DateTime(1858, 11, 17)).Days.ToString(), lNIST.txtFormattedNISTJD.Text);
@@ -74,7 +74,7 @@ namespace SeltaLix.Tests
 
             Assert.Equal("Error in mnuNISTTime_Click", lMessage[0]);
             Assert.False(My.MyProject.Forms.frmNISTRawDataReturn.Visible);
-            Assert.Equal("", My.MyProject.Forms.frmNISTRawDataReturn.txtNISTReposnseRaw.Text);
+            Assert.Equal("", My.MyProject.Forms.frmNISTRawDataReturn.txtNISTResponseRaw.Text);
             Assert.Equal("", My.MyProject.Forms.frmNISTRawDataReturn.txtFormattedNISTJD.Text);
         }
 
@@ -88,7 +88,7 @@ namespace SeltaLix.Tests
         {
             using (var lNIST = new frmNISTRawDataReturn())
             {
-                lNIST.txtNISTReposnseRaw.Text = "61389 26-12-15 20:31:05 " + pTTLH + " 50.0 UTC(NIST) *";
+                lNIST.txtNISTResponseRaw.Text = "61389 26-12-15 20:31:05 " + pTTLH + " 50.0 UTC(NIST) *";
 
                 Assert.Equal("61389", lNIST.txtFormattedNISTJD.Text);
                 Assert.Equal("2026-12-15 20:31:05", lNIST.txtFormattedNISTDateTime.Text);
